@@ -154,6 +154,15 @@ Partial Class Form1
         Me.statusStrip1.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
+        ' Mono's TrackBar checks Value against Maximum even between BeginInit and EndInit, and adding
+        ' PictureBox1 and PictureBox3 to their panels raises BackColorChanged, which sets the sliders.
+        ' The sliders' Maximum is therefore set before any control is added.
+        Me.TrackBar1.Maximum = 255
+        Me.TrackBar2.Maximum = 255
+        Me.TrackBar3.Maximum = 255
+        Me.TrackBar4.Maximum = 255
+        Me.TrackBar5.Maximum = 255
+        Me.TrackBar6.Maximum = 255
         '
         'splitContainer1
         '
@@ -309,7 +318,6 @@ Partial Class Form1
         'TrackBar4
         '
         Me.TrackBar4.Location = New System.Drawing.Point(53, 189)
-        Me.TrackBar4.Maximum = 255
         Me.TrackBar4.Name = "TrackBar4"
         Me.TrackBar4.Size = New System.Drawing.Size(243, 45)
         Me.TrackBar4.TabIndex = 46
@@ -318,7 +326,6 @@ Partial Class Form1
         'TrackBar5
         '
         Me.TrackBar5.Location = New System.Drawing.Point(53, 165)
-        Me.TrackBar5.Maximum = 255
         Me.TrackBar5.Name = "TrackBar5"
         Me.TrackBar5.Size = New System.Drawing.Size(243, 45)
         Me.TrackBar5.TabIndex = 45
@@ -327,7 +334,6 @@ Partial Class Form1
         'TrackBar6
         '
         Me.TrackBar6.Location = New System.Drawing.Point(53, 144)
-        Me.TrackBar6.Maximum = 255
         Me.TrackBar6.Name = "TrackBar6"
         Me.TrackBar6.Size = New System.Drawing.Size(243, 45)
         Me.TrackBar6.TabIndex = 44
@@ -533,7 +539,6 @@ Partial Class Form1
         'TrackBar3
         '
         Me.TrackBar3.Location = New System.Drawing.Point(46, 186)
-        Me.TrackBar3.Maximum = 255
         Me.TrackBar3.Name = "TrackBar3"
         Me.TrackBar3.Size = New System.Drawing.Size(349, 45)
         Me.TrackBar3.TabIndex = 32
@@ -551,7 +556,6 @@ Partial Class Form1
         'TrackBar2
         '
         Me.TrackBar2.Location = New System.Drawing.Point(46, 162)
-        Me.TrackBar2.Maximum = 255
         Me.TrackBar2.Name = "TrackBar2"
         Me.TrackBar2.Size = New System.Drawing.Size(349, 45)
         Me.TrackBar2.TabIndex = 30
@@ -569,7 +573,6 @@ Partial Class Form1
         'TrackBar1
         '
         Me.TrackBar1.Location = New System.Drawing.Point(46, 141)
-        Me.TrackBar1.Maximum = 255
         Me.TrackBar1.Name = "TrackBar1"
         Me.TrackBar1.Size = New System.Drawing.Size(349, 45)
         Me.TrackBar1.TabIndex = 28
