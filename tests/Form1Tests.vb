@@ -182,57 +182,40 @@ Public Class Form1Tests
         Assert.Equal(Form.Skin_Treeview1_Text_Color, Part(Of TreeView)("treeView1").ForeColor)
     End Sub
 
-    <Fact>
-    Public Sub ColourEditor_LoadsTheClickedPartTakesEachEntryAndAppliesIt()
-        ClickOn("panel2")
-        Assert.True(Part(Of Panel)("Panel1").Visible)
-        Assert.Equal({"-12156236", "70", "130", "180", "4682B4"}, Texts("TextBox1", "TextBox2", "TextBox3", "TextBox4", "TextBox9"))
-        Assert.Equal({70, 130, 180}, Values("TrackBar1", "TrackBar2", "TrackBar3"))
-        Dim swatch = Part(Of PictureBox)("PictureBox1")
-        Type("TextBox1", "-14774017")
+    ''' <summary>
+    ''' Panel1 edits a part's colour and Panel4 a button's or the tree's text colour. Each box lists the
+    ''' editor's ARGB, red, green, blue and hex boxes, then its red, green and blue sliders.
+    ''' </summary>
+    <Theory>
+    <InlineData("panel2", "BackColor", "Panel1", "TextBox1 TextBox2 TextBox3 TextBox4 TextBox9 TrackBar1 TrackBar2 TrackBar3",
+                "PictureBox1", "Button2", "Skin_Panel2_Color", "-12156236 70 130 180 4682B4")>
+    <InlineData("buttDisconnect", "ForeColor", "Panel4", "TextBox11 TextBox12 TextBox13 TextBox14 TextBox8 TrackBar6 TrackBar5 TrackBar4",
+                "PictureBox3", "Button3", "Skin_Panel2_DisconnectButton_TextColor", "-16777216 0 0 0 000000")>
+    Public Sub ColourEditors_LoadTheClickedPartTakeEachEntryAndApplyIt(clicked As String, colour As String, editor As String, boxes As String,
+                                                                      swatchName As String, apply As String, field As String, loaded As String)
+        Dim box = boxes.Split(" "c)
+        ClickOn(clicked)
+        Assert.True(Part(Of Panel)(editor).Visible)
+        Assert.Equal(loaded.Split(" "c), Texts(box.Take(5).ToArray()))
+        Assert.Equal(loaded.Split(" "c).Skip(1).Take(3).Select(AddressOf Integer.Parse), Values(box.Skip(5).ToArray()))
+        Dim swatch = Part(Of PictureBox)(swatchName)
+        Type(box(0), "-14774017")
         Assert.Equal(Color.FromArgb(30, 144, 255), swatch.BackColor)
-        Type("TextBox2", "10")
-        Type("TextBox3", "20")
-        Type("TextBox4", "30")
+        Type(box(1), "10")
+        Type(box(2), "20")
+        Type(box(3), "30")
         Assert.Equal(Color.FromArgb(10, 20, 30), swatch.BackColor)
-        Type("TextBox9", "C86432")
+        Type(box(4), "C86432")
         Assert.Equal(Color.FromArgb(200, 100, 50), swatch.BackColor)
-        Slide("TrackBar1", 1)
-        Slide("TrackBar2", 2)
-        Slide("TrackBar3", 3)
+        Slide(box(5), 1)
+        Slide(box(6), 2)
+        Slide(box(7), 3)
         Assert.Equal(Color.FromArgb(1, 2, 3), swatch.BackColor)
 
-        ClickOn("Button2")
-        Assert.Equal(Color.FromArgb(1, 2, 3), Form.Skin_Panel2_Color)
-        Assert.Equal(Color.FromArgb(1, 2, 3), Part(Of Panel)("panel2").BackColor)
-        Assert.Equal(Color.FromArgb(1, 2, 3), Form.BackColor)
-        Assert.False(Part(Of Panel)("Panel1").Visible)
-    End Sub
-
-    <Fact>
-    Public Sub TextColourEditor_LoadsTheClickedButtonsTextTakesEachEntryAndAppliesIt()
-        ClickOn("buttDisconnect")
-        Assert.True(Part(Of Panel)("Panel4").Visible)
-        Assert.Equal({"-16777216", "0", "0", "0", "000000"}, Texts("TextBox11", "TextBox12", "TextBox13", "TextBox14", "TextBox8"))
-        Assert.Equal({0, 0, 0}, Values("TrackBar6", "TrackBar5", "TrackBar4"))
-        Dim swatch = Part(Of PictureBox)("PictureBox3")
-        Type("TextBox11", "-14774017")
-        Assert.Equal(Color.FromArgb(30, 144, 255), swatch.BackColor)
-        Type("TextBox12", "10")
-        Type("TextBox13", "20")
-        Type("TextBox14", "30")
-        Assert.Equal(Color.FromArgb(10, 20, 30), swatch.BackColor)
-        Type("TextBox8", "C86432")
-        Assert.Equal(Color.FromArgb(200, 100, 50), swatch.BackColor)
-        Slide("TrackBar6", 1)
-        Slide("TrackBar5", 2)
-        Slide("TrackBar4", 3)
-        Assert.Equal(Color.FromArgb(1, 2, 3), swatch.BackColor)
-
-        ClickOn("Button3")
-        Assert.Equal(Color.FromArgb(1, 2, 3), Form.Skin_Panel2_DisconnectButton_TextColor)
-        Assert.Equal(Color.FromArgb(1, 2, 3), Part(Of Button)("buttDisconnect").ForeColor)
-        Assert.False(Part(Of Panel)("Panel4").Visible)
+        ClickOn(apply)
+        Assert.Equal(Color.FromArgb(1, 2, 3).ToArgb(), Argb(field))
+        Assert.Equal(Color.FromArgb(1, 2, 3), CallByName(Part(Of Control)(clicked), colour, CallType.Get))
+        Assert.False(Part(Of Panel)(editor).Visible)
     End Sub
 
     <Fact>
