@@ -47,7 +47,13 @@ Public Class Form1
     Dim objRandom As New Random(CInt(Date.Now.Ticks Mod Integer.MaxValue))
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        SetAsDefaultEditor()
+        ' Without the right to write HKEY_CLASSES_ROOT the file type stays unregistered, and the
+        ' editor still starts and opens the file it was given.
+        Try
+            SetAsDefaultEditor()
+        Catch ex As UnauthorizedAccessException
+        Catch ex As Security.SecurityException
+        End Try
 
         ' Seeds the skin fields from the designer colors, so saving before any edit writes the
         ' current look.
@@ -82,13 +88,16 @@ Public Class Form1
         ' open command passes the file path as %1, which Form1_Load reads through Command().
         regKey = Registry.ClassesRoot.CreateSubKey("EntitySkinEditor\")
         regKey.SetValue("", "Entity Skin File")
+        regKey.Close()
 
         regKey = Registry.ClassesRoot.CreateSubKey("EntitySkinEditor\shell\open\command")
         regKey.SetValue("", Application.ExecutablePath + " %1")
+        regKey.Close()
 
         regKey = Registry.ClassesRoot.CreateSubKey("EntitySkinEditor\DefaultIcon")
         ' ",0" selects the first icon resource in the executable.
         regKey.SetValue("", Application.ExecutablePath + ",0")
+        regKey.Close()
 
         ' Maps the .esf extension to the file type registered above.
         regKey = Registry.ClassesRoot.CreateSubKey(".esf")
@@ -508,21 +517,26 @@ Public Class Form1
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         ' The box holds the signed ToArgb value, so a typed number must include the alpha byte.
         ' 255 gives blue with alpha 0, while -16776961 gives opaque blue. Val stops at the first
-        ' character it cannot read and returns 0 for an empty box.
+        ' character it cannot read and returns 0 for an empty box. A number beyond the Integer
+        ' range cannot be converted, and the swatch then keeps its color.
+        On Error Resume Next
         PictureBox1.BackColor = Color.FromArgb(Val(TextBox1.Text))
     End Sub
 
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
-        ' Each channel box must hold 0 to 255, because Color.FromArgb raises ArgumentException for
-        ' any other value. An empty box counts as 0.
+        ' Color.FromArgb raises ArgumentException for a channel outside 0 to 255, and the swatch
+        ' then keeps its color until the entry is valid. An empty box counts as 0.
+        On Error Resume Next
         PictureBox1.BackColor = Color.FromArgb(Val(TextBox2.Text), Val(TextBox3.Text), Val(TextBox4.Text))
     End Sub
 
     Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
+        On Error Resume Next
         PictureBox1.BackColor = Color.FromArgb(Val(TextBox2.Text), Val(TextBox3.Text), Val(TextBox4.Text))
     End Sub
 
     Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
+        On Error Resume Next
         PictureBox1.BackColor = Color.FromArgb(Val(TextBox2.Text), Val(TextBox3.Text), Val(TextBox4.Text))
     End Sub
 
@@ -645,6 +659,7 @@ Public Class Form1
     ''' Handles TextBox11, the ARGB box of Panel4, not TextBox5.
     ''' </summary>
     Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox11.TextChanged
+        On Error Resume Next
         PictureBox3.BackColor = Color.FromArgb(Val(TextBox11.Text))
     End Sub
 
@@ -669,14 +684,17 @@ Public Class Form1
     End Sub
 
     Private Sub TextBox12_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox12.TextChanged
+        On Error Resume Next
         PictureBox3.BackColor = Color.FromArgb(Val(TextBox12.Text), Val(TextBox13.Text), Val(TextBox14.Text))
     End Sub
 
     Private Sub TextBox13_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox13.TextChanged
+        On Error Resume Next
         PictureBox3.BackColor = Color.FromArgb(Val(TextBox12.Text), Val(TextBox13.Text), Val(TextBox14.Text))
     End Sub
 
     Private Sub TextBox14_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox14.TextChanged
+        On Error Resume Next
         PictureBox3.BackColor = Color.FromArgb(Val(TextBox12.Text), Val(TextBox13.Text), Val(TextBox14.Text))
     End Sub
 

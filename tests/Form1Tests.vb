@@ -107,6 +107,25 @@ Public Class Form1Tests
         Assert.Equal(Color.WhiteSmoke, window.Skin_Panel3_Color)
     End Sub
 
+    <DllImport("libc")>
+    Private Shared Function seteuid(uid As Integer) As Integer
+    End Function
+
+    <Fact>
+    Public Sub Start_WithoutTheRightToRegister_StillSeedsTheSkin()
+        Registry.ClassesRoot.DeleteSubKeyTree("EntitySkinEditor", False)
+        Using window As New Form1()
+            Assert.Equal(0, seteuid(65534))
+            Try
+                window.Show()
+            Finally
+                seteuid(0)
+            End Try
+            Assert.Null(Registry.ClassesRoot.OpenSubKey("EntitySkinEditor"))
+            Assert.Equal(Color.SteelBlue, window.Skin_Panel2_Color)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OpenSkinFile_AppliesEachSkinsColoursAndInformation()
         FileName = WriteSkin("red one.esf", "<Skin_Name>Red &amp; Co</Skin_Name><Skin_Author>Ann</Skin_Author><Skin_Version>1</Skin_Version>" &
@@ -204,6 +223,9 @@ Public Class Form1Tests
         Type(box(1), "10")
         Type(box(2), "20")
         Type(box(3), "30")
+        Assert.Equal(Color.FromArgb(10, 20, 30), swatch.BackColor)
+        Type(box(2), "300")
+        Type(box(0), "4294967296")
         Assert.Equal(Color.FromArgb(10, 20, 30), swatch.BackColor)
         Type(box(4), "C86432")
         Assert.Equal(Color.FromArgb(200, 100, 50), swatch.BackColor)
