@@ -5,7 +5,7 @@ Public Class Form1
     Public userdidit As Boolean = True
     Public Edit_type, Edit_type2 As Integer
 
-    Public dontlaunchthatshit As Boolean = False
+    Public checkBoxesReady As Boolean = False
 
 
     Public Skin_Author As String
@@ -228,8 +228,8 @@ Public Class Form1
         ' All four check boxes share this flag, which starts False, so the first CheckedChanged
         ' among them is ignored and only sets the flag. The designer sets scanbspwithifp.Checked
         ' to True in InitializeComponent, which raises that first event before the form is shown.
-        If dontlaunchthatshit = False Then
-            dontlaunchthatshit = True
+        If checkBoxesReady = False Then
+            checkBoxesReady = True
             Exit Sub
         End If
         ' Setting Checked back raises CheckedChanged again. The nested call finds the flag set,
@@ -242,8 +242,8 @@ Public Class Form1
 
     Private Sub parsedCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles parsedCheckBox.CheckedChanged
         Call ClearMyData()
-        If dontlaunchthatshit = False Then
-            dontlaunchthatshit = True
+        If checkBoxesReady = False Then
+            checkBoxesReady = True
             Exit Sub
         End If
         parsedCheckBox.Checked = False
@@ -253,8 +253,8 @@ Public Class Form1
 
     Private Sub soundsCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soundsCheckBox.CheckedChanged
         Call ClearMyData()
-        If dontlaunchthatshit = False Then
-            dontlaunchthatshit = True
+        If checkBoxesReady = False Then
+            checkBoxesReady = True
             Exit Sub
         End If
         soundsCheckBox.Checked = False
@@ -264,8 +264,8 @@ Public Class Form1
 
     Private Sub scanbspwithifp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scanbspwithifp.CheckedChanged
         Call ClearMyData()
-        If dontlaunchthatshit = False Then
-            dontlaunchthatshit = True
+        If checkBoxesReady = False Then
+            checkBoxesReady = True
             Exit Sub
         End If
         ' This box starts checked, so it is forced back to True where the other three are forced
@@ -541,17 +541,17 @@ Public Class Form1
     End Sub
 
     Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.Scroll
-        Call DOTheCOLORShit()
+        Call ApplySliderColor()
     End Sub
 
     Private Sub TrackBar3_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar3.Scroll
-        Call DOTheCOLORShit()
+        Call ApplySliderColor()
     End Sub
 
     Private Sub TrackBar2_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar2.Scroll
-        Call DOTheCOLORShit()
+        Call ApplySliderColor()
     End Sub
-    Public Sub DOTheCOLORShit()
+    Public Sub ApplySliderColor()
         PictureBox1.BackColor = Color.FromArgb(TrackBar1.Value, TrackBar2.Value, TrackBar3.Value)
     End Sub
     Public Sub LoadTheOldColor(ByVal Color2Edit As Color, ByVal Edit_Type1 As Integer)
@@ -663,7 +663,7 @@ Public Class Form1
         PictureBox3.BackColor = Color.FromArgb(Val(TextBox11.Text))
     End Sub
 
-    Public Sub DOTheCOLORShit2()
+    Public Sub ApplySliderColor2()
         ' Clearing the flag makes the resulting BackColorChanged skip the refresh, so the sliders
         ' and boxes are not rewritten while the user drags. The handler then sets the flag back to
         ' True.
@@ -672,15 +672,15 @@ Public Class Form1
     End Sub
 
     Private Sub TrackBar6_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar6.Scroll
-        Call DOTheCOLORShit2()
+        Call ApplySliderColor2()
     End Sub
 
     Private Sub TrackBar5_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar5.Scroll
-        Call DOTheCOLORShit2()
+        Call ApplySliderColor2()
     End Sub
 
     Private Sub TrackBar4_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar4.Scroll
-        Call DOTheCOLORShit2()
+        Call ApplySliderColor2()
     End Sub
 
     Private Sub TextBox12_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox12.TextChanged

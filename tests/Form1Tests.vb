@@ -271,7 +271,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub PanelThreeCheckBoxes_SwallowTheDesignersEventThenOpenTheTextColourEditorAndStayAsTheyWere()
-        Assert.True(Form.dontlaunchthatshit)
+        Assert.True(Form.checkBoxesReady)
         Assert.False(Part(Of Panel)("Panel1").Visible)
         ClickOn("recursiveCheckBox")
         Assert.False(Part(Of CheckBox)("recursiveCheckBox").Checked)
