@@ -655,10 +655,7 @@ Public Class Form1
         End If
     End Sub
 
-    ''' <summary>
-    ''' Handles TextBox11, the ARGB box of Panel4, not TextBox5.
-    ''' </summary>
-    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox11.TextChanged
+    Private Sub TextBox11_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox11.TextChanged
         On Error Resume Next
         PictureBox3.BackColor = Color.FromArgb(Val(TextBox11.Text))
     End Sub
