@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Xml
 Imports Microsoft.Win32
 Public Class Form1
-    Public userdidit As Boolean = True
+    Public refreshColorControls As Boolean = True
     Public Edit_type, Edit_type2 As Integer
 
     Public checkBoxesReady As Boolean = False
@@ -557,7 +557,7 @@ Public Class Form1
     Public Sub LoadTheOldColor(ByVal Color2Edit As Color, ByVal Edit_Type1 As Integer)
         ' Edit_type decides which Skin_ field Button2_Click writes.
         Edit_type = Edit_Type1
-        userdidit = True
+        refreshColorControls = True
         ' Setting the swatch raises BackColorChanged, which fills Panel1's ARGB, channel, slider
         ' and hex controls.
         PictureBox1.BackColor = Color2Edit
@@ -566,7 +566,7 @@ Public Class Form1
         Edit_type2 = Edit_Type1
         ' Must be True before PictureBox3 is set, so that its BackColorChanged refreshes the ARGB,
         ' channel, slider and hex controls to the loaded color.
-        userdidit = True
+        refreshColorControls = True
         PictureBox3.BackColor = Color2Edit
     End Sub
 
@@ -576,7 +576,7 @@ Public Class Form1
         Dim Green As Integer = PictureBox1.BackColor.G
         Dim Blue As Integer = PictureBox1.BackColor.B
 
-        userdidit = False
+        refreshColorControls = False
         ' Each write below raises that box's TextChanged, which sets PictureBox1.BackColor from
         ' the boxes again. No flag is checked here, unlike the PictureBox3 handler, so those
         ' nested events re-enter this method.
@@ -606,7 +606,7 @@ Public Class Form1
         Dim TheDialog As New ColorDialog
         TheDialog.FullOpen = True
         If TheDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            userdidit = True
+            refreshColorControls = True
             PictureBox1.BackColor = TheDialog.Color
         End If
     End Sub
@@ -615,12 +615,12 @@ Public Class Form1
         ' The flag is cleared while the text boxes and sliders are written. Their TextChanged
         ' handlers write PictureBox3.BackColor again, and any BackColorChanged raised that way
         ' takes the Else branch. That branch skips the refresh and sets the flag back to True.
-        If userdidit = True Then
+        If refreshColorControls = True Then
             Dim Red As Integer = PictureBox3.BackColor.R
             Dim Green As Integer = PictureBox3.BackColor.G
             Dim Blue As Integer = PictureBox3.BackColor.B
 
-            userdidit = False
+            refreshColorControls = False
             TextBox11.Text = PictureBox3.BackColor.ToArgb
             TextBox12.Text = Red
             TextBox13.Text = Green
@@ -640,9 +640,9 @@ Public Class Form1
             If Len(Green1) = 1 Then Green1 = "0" & Green1
             If Len(Blue1) = 1 Then Blue1 = "0" & Blue1
             TextBox8.Text = Red1 & Green1 & Blue1
-            userdidit = True
+            refreshColorControls = True
         Else
-            userdidit = True
+            refreshColorControls = True
         End If
     End Sub
 
@@ -650,7 +650,7 @@ Public Class Form1
         Dim TheDialog As New ColorDialog
         TheDialog.FullOpen = True
         If TheDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            userdidit = True
+            refreshColorControls = True
             PictureBox3.BackColor = TheDialog.Color
         End If
     End Sub
@@ -664,7 +664,7 @@ Public Class Form1
         ' Clearing the flag makes the resulting BackColorChanged skip the refresh, so the sliders
         ' and boxes are not rewritten while the user drags. The handler then sets the flag back to
         ' True.
-        userdidit = False
+        refreshColorControls = False
         PictureBox3.BackColor = Color.FromArgb(TrackBar6.Value, TrackBar5.Value, TrackBar4.Value)
     End Sub
 
