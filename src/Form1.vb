@@ -106,7 +106,7 @@ Public Class Form1
 
     End Sub
 
-    Public Sub RunTheFix()
+    Public Sub ApplySkin()
         ' Copies every Skin_ field onto the controls it colors, so call it after changing any
         ' field. The form and splitContainer1 share the panel2 background.
         panel2.BackColor = Skin_Panel2_Color
@@ -367,7 +367,7 @@ Public Class Form1
     Public Sub ReadSkinXML(ByVal FilePath As String)
         ' Any failing statement is skipped and the next one runs. A missing file, a missing
         ' element or text that Convert.ToInt32 rejects leaves the matching field at its previous
-        ' value. RunTheFix still applies whatever was read.
+        ' value. ApplySkin still applies whatever was read.
         On Error Resume Next
         Dim sr As New StreamReader(FilePath)
         Dim xmlReader As New XmlTextReader(sr)
@@ -426,7 +426,7 @@ Public Class Form1
         TextBox5.Text = Skin_Name
         TextBox6.Text = Skin_Author
         TextBox7.Text = Skin_Version
-        Call RunTheFix()
+        Call ApplySkin()
     End Sub
 
     Public Sub SaveSkinXML()
@@ -510,7 +510,7 @@ Public Class Form1
         ElseIf Edit_type2 = 13 Then
             Skin_LibraryPanel_Text_Color = PictureBox1.BackColor
         End If
-        RunTheFix()
+        ApplySkin()
         Panel1.Visible = False
     End Sub
 
@@ -730,7 +730,7 @@ Public Class Form1
         ElseIf Edit_type2 = 13 Then
             Skin_LibraryPanel_Text_Color = PictureBox3.BackColor
         End If
-        Call RunTheFix()
+        Call ApplySkin()
         Panel4.Visible = False
     End Sub
 
@@ -769,7 +769,7 @@ Public Class Form1
         Skin_LibraryPanel_Color = Color.FromArgb(GetRandomNumber(0, 254), GetRandomNumber(0, 254), GetRandomNumber(0, 254))
         Skin_Treeview1_Background_Color = Color.FromArgb(GetRandomNumber(0, 254), GetRandomNumber(0, 254), GetRandomNumber(0, 254))
         Skin_Treeview1_Text_Color = Color.FromArgb(GetRandomNumber(0, 254), GetRandomNumber(0, 254), GetRandomNumber(0, 254))
-        RunTheFix()
+        ApplySkin()
     End Sub
 
     Function GetRandomNumber(Optional ByVal Low As Integer = 0, Optional ByVal High As Integer = 254) As Integer
