@@ -160,7 +160,7 @@ Public Class Form1
     End Sub
 
     Private Sub panel2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles panel2.MouseClick
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Color, 0)
     End Sub
@@ -169,62 +169,62 @@ Public Class Form1
     ''' Clicks on the splitter area edit the same panel2 background as panel2 itself.
     ''' </summary>
     Private Sub splitContainer1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles splitContainer1.MouseClick
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Color, 0)
     End Sub
 
 
     Private Sub label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles label6.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Text_Color, 1)
     End Sub
 
     Private Sub label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles label4.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Text_Color, 1)
     End Sub
 
     Private Sub panel3_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles panel3.MouseClick
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel3_Color, 6)
     End Sub
 
     Private Sub LibraryPanel_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_LibraryPanel_Color, 10)
     End Sub
 
     Private Sub label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles label1.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel3_Text_Color, 7)
     End Sub
 
     Private Sub label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles label3.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel3_Text_Color, 7)
     End Sub
 
     Private Sub label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles label5.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel3_Text_Color, 7)
     End Sub
 
     Private Sub label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles label2.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel3_Text_Color, 7)
     End Sub
 
     Private Sub recursiveCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles recursiveCheckBox.CheckedChanged
-        Call ClearMyData()
+        Call HideEditors()
         ' All four check boxes share this flag, which starts False, so the first CheckedChanged
         ' among them is ignored and only sets the flag. The designer sets scanbspwithifp.Checked
         ' to True in InitializeComponent, which raises that first event before the form is shown.
@@ -241,7 +241,7 @@ Public Class Form1
     End Sub
 
     Private Sub parsedCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles parsedCheckBox.CheckedChanged
-        Call ClearMyData()
+        Call HideEditors()
         If checkBoxesReady = False Then
             checkBoxesReady = True
             Exit Sub
@@ -252,7 +252,7 @@ Public Class Form1
     End Sub
 
     Private Sub soundsCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soundsCheckBox.CheckedChanged
-        Call ClearMyData()
+        Call HideEditors()
         If checkBoxesReady = False Then
             checkBoxesReady = True
             Exit Sub
@@ -263,7 +263,7 @@ Public Class Form1
     End Sub
 
     Private Sub scanbspwithifp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scanbspwithifp.CheckedChanged
-        Call ClearMyData()
+        Call HideEditors()
         If checkBoxesReady = False Then
             checkBoxesReady = True
             Exit Sub
@@ -276,7 +276,7 @@ Public Class Form1
     End Sub
 
     Private Sub saveMetaButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saveMetaButton.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel3_Button_Color, 8)
         ' Buttons have a background and a text color, so both editors open: Panel1 edits the
@@ -286,7 +286,7 @@ Public Class Form1
     End Sub
 
     Private Sub loadMetaButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loadMetaButton.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel3_Button_Color, 8)
         Panel4.Visible = True
@@ -295,7 +295,7 @@ Public Class Form1
     End Sub
 
     Private Sub signMapButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles signMapButton.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Button_Color, 2)
         Panel4.Visible = True
@@ -303,7 +303,7 @@ Public Class Form1
     End Sub
 
     Private Sub buildButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buildButton.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Button_Color, 2)
         Panel4.Visible = True
@@ -312,7 +312,7 @@ Public Class Form1
 
 
     Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Button_Color, 2)
         Panel4.Visible = True
@@ -320,7 +320,7 @@ Public Class Form1
     End Sub
 
     Private Sub analyzeMapButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles analyzeMapButton.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Button_Color, 2)
         Panel4.Visible = True
@@ -328,7 +328,7 @@ Public Class Form1
     End Sub
 
     Private Sub buttConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttConnect.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_Button_Color, 2)
         Panel4.Visible = True
@@ -336,7 +336,7 @@ Public Class Form1
     End Sub
 
     Private Sub buttDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttDisconnect.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Panel2_DisconnectButton_Color, 4)
         Panel4.Visible = True
@@ -345,7 +345,7 @@ Public Class Form1
 
 
     Private Sub treeView1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles treeView1.MouseClick
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_Treeview1_Background_Color, 11)
         Panel4.Visible = True
@@ -356,7 +356,7 @@ Public Class Form1
     End Sub
 
     Private Sub OpenSkinFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenSkinFileToolStripMenuItem.Click
-        Call ClearMyData()
+        Call HideEditors()
         Dim TheDialog As New OpenFileDialog()
         TheDialog.Filter = "Entity Skin File|*.esf"
         If TheDialog.ShowDialog() = DialogResult.OK Then
@@ -469,7 +469,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub SaveSkinFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveSkinFileToolStripMenuItem.Click
-        Call ClearMyData()
+        Call HideEditors()
         ' All three information fields must be filled. Otherwise Panel5 opens so they can be
         ' entered, and nothing is written.
         If TextBox5.Text = "" Or TextBox6.Text = "" Or TextBox7.Text = "" Then
@@ -734,7 +734,7 @@ Public Class Form1
         Panel4.Visible = False
     End Sub
 
-    Public Sub ClearMyData()
+    Public Sub HideEditors()
         ' Hides every editor panel so that only the one opened next is visible. Each click handler
         ' calls this first.
         Panel1.Visible = False
@@ -743,17 +743,17 @@ Public Class Form1
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel5.Visible = False
     End Sub
 
     Private Sub SkinInformationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SkinInformationToolStripMenuItem.Click
-        Call ClearMyData()
+        Call HideEditors()
         Panel5.Visible = True
     End Sub
 
     Private Sub RandomColorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RandomColorsToolStripMenuItem.Click
-        Call ClearMyData()
+        Call HideEditors()
         ' Channels range from 0 to 254, so 255 never appears. Skin_LibraryPanel_Text_Color is left
         ' as it was.
         Skin_Panel2_Color = Color.FromArgb(GetRandomNumber(0, 254), GetRandomNumber(0, 254), GetRandomNumber(0, 254))
@@ -803,7 +803,7 @@ Public Class Form1
     ''' text.
     ''' </summary>
     Private Sub references_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles references.MouseClick
-        Call ClearMyData()
+        Call HideEditors()
         Panel1.Visible = True
         Call LoadTheOldColor(Skin_LibraryPanel_Color, 10)
         Panel4.Visible = True
