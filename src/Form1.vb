@@ -385,40 +385,40 @@ Public Class Form1
         ' Colors are stored as the signed decimal from Color.ToArgb, with alpha included, so
         ' opaque colors are negative. Opaque R=30, G=144, B=255 is &HFF1E90FF, which is written as
         ' -14774017 and read back as the same color.
-        Skin_Panel2_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel2_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel2_Text_Color")
-        Skin_Panel2_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel2_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel2_Button_Color")
-        Skin_Panel2_Button_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel2_Button_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel2_ButtonText_Color")
-        Skin_Panel2_ButtonText_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel2_ButtonText_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel2_DisconnectButton_Color")
-        Skin_Panel2_DisconnectButton_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel2_DisconnectButton_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel2_DisconnectButton_TextColor")
-        Skin_Panel2_DisconnectButton_TextColor = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel2_DisconnectButton_TextColor = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel3_Color")
-        Skin_Panel3_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel3_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel3_Text_Color")
-        Skin_Panel3_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel3_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel3_Button_Color")
-        Skin_Panel3_Button_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel3_Button_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Panel3_ButtonText_Color")
-        Skin_Panel3_ButtonText_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Panel3_ButtonText_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_LibraryPanel_Color")
-        Skin_LibraryPanel_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_LibraryPanel_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_LibraryPanel_Text_Color")
-        Skin_LibraryPanel_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_LibraryPanel_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Treeview1_Background_Color")
-        Skin_Treeview1_Background_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Treeview1_Background_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Treeview1_Text_Color")
-        Skin_Treeview1_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText.ToString))
+        Skin_Treeview1_Text_Color = Color.FromArgb(Convert.ToInt32(xmlNode.InnerText))
 
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Author")
-        Skin_Author = xmlNode.InnerText.ToString
+        Skin_Author = xmlNode.InnerText
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Name")
-        Skin_Name = xmlNode.InnerText.ToString
+        Skin_Name = xmlNode.InnerText
         xmlNode = xmlNodeList.Item(0).SelectSingleNode("Skin_Version")
-        Skin_Version = xmlNode.InnerText.ToString
+        Skin_Version = xmlNode.InnerText
 
         ' Closing the reader releases the file so it can be saved over.
         sr.Close()
@@ -775,7 +775,7 @@ Public Class Form1
     Function GetRandomNumber(Optional ByVal Low As Integer = 0, Optional ByVal High As Integer = 254) As Integer
         ' Random.Next excludes its upper bound, so High + 1 makes the range inclusive. With the
         ' defaults the result is 0 to 254.
-        Return CInt(objRandom.Next(Low, High + 1))
+        Return objRandom.Next(Low, High + 1)
     End Function
 
     Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox8.TextChanged
